@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdColorMinuteInGr As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorMinuteInSk As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorMinuteInPi As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBkDiamond As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorMtCrystal As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorDeepForest As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorSweetPink As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorClassicYellow As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorOceanBlue As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdShowFace As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdShowFaceOn As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdShowFaceOff As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdXmlAutoSave As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdVersion As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesign As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfo As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfoDf As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfoLn As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfoOv As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfoNum As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfoCh As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfoNo As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorClockWh As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfoStar As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOut As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackIn As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutWh As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutBl As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutSl As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutGo As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutWo As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutOr As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutGr As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutSk As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdColorBackOutPi As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignInfoZod As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignSecond As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignSecondDf As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignSecondNo As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdHomepage As System.Windows.Forms.MenuItem
+    Friend WithEvents pcb As System.Windows.Forms.PictureBox
+    Friend WithEvents cmdDesignHandMotion As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignHandMotionH As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignHandMotionM As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignHandMotionHFullA As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignHandMotionHDig As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignHandMotionMFullA As System.Windows.Forms.MenuItem
+    Friend WithEvents cmdDesignHandMotionMDig As System.Windows.Forms.MenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+End Class
