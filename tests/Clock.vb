@@ -1,5 +1,4 @@
 Imports System.Runtime.ExceptionServices
-Imports System.Xml.Serialization
 Imports AnalogClock
 
 ' Every test drives real windows and shares the settings files beside AnalogClock.exe.
@@ -61,18 +60,6 @@ Public Class Clock
         Return New clsXmlItem With {.ShowTopMost = True, .ShowClockFace = True, .ClockDesignInfo = 1,
             .ClockColorDefault = True, .MomentErase = 1, .MomentEraseDoubleClick = True, .MomentEraseCtrlMove = True,
             .MomentEraseTimeDoubleClick = 7000, .MomentEraseTimeCtrlMove = 3000}
-    End Function
-
-    Public Shared Sub Save(item As clsXmlItem)
-        Using s As New FileStream(SettingsFile, FileMode.Create)
-            Call New XmlSerializer(GetType(clsXmlItem)).Serialize(s, item)
-        End Using
-    End Sub
-
-    Public Shared Function Saved(Of T)(file As String) As T
-        Using s As New FileStream(file, FileMode.Open)
-            Return CType(New XmlSerializer(GetType(T)).Deserialize(s), T)
-        End Using
     End Function
 
     ''' <summary>Lets the form's timer and events run for ms milliseconds.</summary>

@@ -52,7 +52,7 @@ Public Class JobTests
                        s.TimeInfoColor = "LimeGreen" : s.HourColor = "Black" : s.HourOutColor = "White"
                        s.MinuteColor = "Black" : s.MinuteOutColor = "White" : s.SecondColor = "Red"
                        s.MomentErase = 3 : s.ShowTaskBarIcon = True : s.XMLAutoSave = True
-                       Clock.Save(s)
+                       Call New clsXml().SetXmlFile(s)
                    End Sub)
     End Sub
 
@@ -180,7 +180,7 @@ Public Class JobTests
                        c.Click("cmdColorClockGo")
                        c.Answer(DialogResult.Yes)
                        c.Click("cmdColorCustomSave")
-                       Dim saved = Clock.Saved(Of clsColorSetting)(Clock.ColourFile)
+                       Dim saved = New clsXml().GetColorSettingFile()
                        Assert.Equal({"Gold", "LightSkyBlue", "White", "LimeGreen", "MidnightBlue", "DarkOrange", "MidnightBlue", "DarkOrange", "Red"},
                                     {saved.ClockColor, saved.ClockBackColor, saved.ClockBackClrColor, saved.TimeInfoColor, saved.HourColor,
                                      saved.HourOutColor, saved.MinuteColor, saved.MinuteOutColor, saved.SecondColor})
@@ -344,14 +344,14 @@ Public Class JobTests
                        c.Answer(DialogResult.Yes)
                        c.Click("cmdXmlAutoSave")
                        Assert.False(c.Ticked("cmdXmlAutoSave"))
-                       Assert.False(Clock.Saved(Of clsXmlItem)(Clock.SettingsFile).XMLAutoSave)
+                       Assert.False(New clsXml().GetXmlFile().XMLAutoSave)
 
                        File.Delete(Clock.SettingsFile)
                        c.Click("cmdXmlAutoSave")
                        c.Click("cmdSkeletonStrong")
                        c.Click("cmdQuit")
                        Assert.True(c.Form.IsDisposed)
-                       Dim saved = Clock.Saved(Of clsXmlItem)(Clock.SettingsFile)
+                       Dim saved = New clsXml().GetXmlFile()
                        Assert.True(saved.XMLAutoSave)
                        Assert.Equal(1, saved.ShowOpacity)
                    End Sub)

@@ -38,7 +38,7 @@ Public Class RuleTests
                        s.ShowOpacity = 7 : s.ClockSizeDiffer = 30 : s.ShowFix = 9 : s.ClockDesignInfo = 0 : s.ClockDesignSecond = 1
                        s.ClockDesignHandMotionH = 2 : s.ClockDesignHandMotionM = 2 : s.MomentErase = 0
                        s.MomentEraseTimeDoubleClick = 5000000 : s.MomentEraseTimeCtrlMove = 2000
-                       Clock.Save(s)
+                       Call New clsXml().SetXmlFile(s)
                    End Sub)
     End Sub
 
@@ -53,7 +53,7 @@ Public Class RuleTests
                    Sub()
                        Dim s = Clock.Defaults()
                        s.ClockColorDefault = False : s.ClockColorCustom = True
-                       Clock.Save(s)
+                       Call New clsXml().SetXmlFile(s)
                    End Sub)
     End Sub
 
