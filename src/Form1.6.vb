@@ -64,7 +64,7 @@ Partial Public Class Form1
                 pathStartY = 17
                 pathWidth = 600 - 34
                 pathHeight = 600 - 34
-                NowClockSize = 500
+                NowClockSize = 600
             ElseIf Me.Height >= 500 Then
                 Me.Width = 500
                 Me.Height = 500
@@ -485,6 +485,8 @@ Partial Public Class Form1
             newGraphics = pcb.CreateGraphics
             newGraphics.DrawImage(bmp, 0, 0)
             newGraphics.Dispose()
+            brushElipce.Dispose()
+            penBase.Dispose()
             Grah.Dispose()
             bmp.Dispose()
 
@@ -759,7 +761,11 @@ Partial Public Class Form1
                     ' The hands below draw on the same Graphics, so the rotation must be
                     ' cleared here or the hands would come out rotated.
                     Grah.ResetTransform()
+                    fnt.Dispose()
+                    brush.Dispose()
+                    sf.Dispose()
             End Select
+            penBase.Dispose()
 
             Exit Sub
         Catch ex As Exception
@@ -773,9 +779,10 @@ Partial Public Class Form1
     '#########################################################################################################################################
     Private Sub makeClockTime(ByRef Grah As Drawing.Graphics)
         Try
-            Dim targetHour As Integer = DateTime.Now.Hour
-            Dim targetMinute As Integer = DateTime.Now.Minute
-            Dim targetSecond As Integer = DateTime.Now.Second
+            Dim targetNow As DateTime = DateTime.Now
+            Dim targetHour As Integer = targetNow.Hour
+            Dim targetMinute As Integer = targetNow.Minute
+            Dim targetSecond As Integer = targetNow.Second
 
             ' The draw order sets the stacking: face, then hour, minute and second hands, so
             ' the second hand is on top.

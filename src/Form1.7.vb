@@ -158,6 +158,7 @@ Partial Public Class Form1
                         Grah.FillEllipse(sbsFualColor, ClineX - fX, ClineY - fY, fWidth, fWidth)
                         fX = Hsize
                         Grah.FillEllipse(sbsFualColor, ClineX + fX, ClineY - fY, fWidth, fWidth)
+                        sbsFualColor.Dispose()
 
                         Wsize = r / 4
                         Hsize = Wsize / 2
@@ -190,6 +191,7 @@ Partial Public Class Form1
                         Rfwidth = Total - r / 19
 
                         Grah.FillEllipse(RsbsFualColor, ClineX - Rfx, ClineY - Rfy, Rfwidth, Rfwidth)
+                        RsbsFualColor.Dispose()
 
                         Wsize = r / 3
                         Hsize = Wsize / 2
@@ -222,6 +224,7 @@ Partial Public Class Form1
                         Uy = nHeight
                         Uwidth = Total - r / 19
                         Grah.FillEllipse(UsbsFualColor, ClineX + Ux, ClineY - Uy, Uwidth, Uwidth)
+                        UsbsFualColor.Dispose()
 
                         Wsize = r / 3
                         Hsize = Wsize / 2
@@ -246,6 +249,7 @@ Partial Public Class Form1
                         Grah.FillEllipse(UUsbsFualColor, ClineX - UUx, ClineY - UUy, UUwidth, UUwidth)
                         UUx = Hsize
                         Grah.FillEllipse(UUsbsFualColor, ClineX + UUx, ClineY - UUy, UUwidth, UUwidth)
+                        UUsbsFualColor.Dispose()
 
                         Wsize = r / 3
                         Hsize = Wsize / 2
@@ -285,9 +289,11 @@ Partial Public Class Form1
                         Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total)
 
                     Case Else
+                        pnFace.Dispose()
                         Exit Sub
 
                 End Select
+                pnFace.Dispose()
 
             End If
 
@@ -351,6 +357,7 @@ Partial Public Class Form1
             pn.Color = clrHour
             pn.Width = 5
             Grah.DrawLine(pn, ClineX, ClineY, ClineX + y, ClineY - x)
+            pn.Dispose()
 
         Catch ex As Exception
 
@@ -392,6 +399,7 @@ Partial Public Class Form1
             pn.Color = clrMinute
             pn.Width = 2
             Grah.DrawLine(pn, ClineX, ClineY, ClineX + y, ClineY - x)
+            pn.Dispose()
 
             ' Only when ClockDesignSecond is 99 does the minute hand get its own 8-px hub: a
             ' shadow, an outline disc and a 4-px centre. Otherwise this method draws no hub.
@@ -402,6 +410,7 @@ Partial Public Class Form1
                 Grah.FillEllipse(bush, ClineX - 4, ClineY - 4, 8, 8)
                 bush.Color = clrMinute
                 Grah.FillEllipse(bush, ClineX - 2, ClineY - 2, 4, 4)
+                bush.Dispose()
 
             End If
 
@@ -449,12 +458,14 @@ Partial Public Class Form1
             Grah.DrawLine(pn, ClineX + 3, ClineY + 3, ClineX + 3 + my, ClineY - mx + 3)
             pn.Color = clrSecond
             Grah.DrawLine(pn, ClineX, ClineY, ClineX + my, ClineY - mx)
+            pn.Dispose()
 
             ' The 10-px hub is drawn last so it covers the inner ends of both second-hand strokes.
             bus = New SolidBrush(clrClockShadow)
             Grah.FillEllipse(bus, ClineX - 5 + 3, ClineY - 5 + 3, 10, 10)
             bus.Color = clrSecond
             Grah.FillEllipse(bus, ClineX - 5, ClineY - 5, 10, 10)
+            bus.Dispose()
 
         Catch ex As Exception
 
@@ -516,6 +527,7 @@ Partial Public Class Form1
             ' size.
             NowClockSize = pcb.Height
             Me.Region = New Region(gp)
+            gp.Dispose()
             pcb.Refresh()
 
         Catch ex As Exception

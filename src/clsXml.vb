@@ -76,18 +76,19 @@ Public Class clsXml
             xs = New XmlSerializer(GetType(clsXmlItem))
             ' FileMode.Open throws if the file is absent. LoadXml checks that the file exists
             ' before calling.
-            Dim fs As FileStream = New FileStream(fn, FileMode.Open)
-            Dim settings As New XmlReaderSettings()
-            ' With DTDs prohibited and no resolver, the file cannot pull in entities or other
-            ' documents. A DOCTYPE raises an XmlException instead.
-            settings.DtdProcessing = DtdProcessing.Prohibit
-            settings.XmlResolver = Nothing
-            Dim xr As XmlReader = XmlReader.Create(fs, settings)
-            cls = CType(xs.Deserialize(xr), clsXmlItem)
-            ' XmlReaderSettings.CloseInput defaults to False, so the reader does not close the
-            ' stream, and the stream is closed separately.
-            xr.Close()
-            fs.Close()
+            Using fs As FileStream = New FileStream(fn, FileMode.Open)
+                Dim settings As New XmlReaderSettings()
+                ' With DTDs prohibited and no resolver, the file cannot pull in entities or other
+                ' documents. A DOCTYPE raises an XmlException instead.
+                settings.DtdProcessing = DtdProcessing.Prohibit
+                settings.XmlResolver = Nothing
+                Dim xr As XmlReader = XmlReader.Create(fs, settings)
+                cls = CType(xs.Deserialize(xr), clsXmlItem)
+                ' XmlReaderSettings.CloseInput defaults to False, so the reader does not close the
+                ' stream, and the stream is closed separately.
+                xr.Close()
+                fs.Close()
+            End Using
 
             GetXmlFile = cls
 
@@ -136,14 +137,15 @@ Public Class clsXml
             Dim cls As clsColorSetting
             Dim xs As XmlSerializer
             xs = New XmlSerializer(GetType(clsColorSetting))
-            Dim fs As FileStream = New FileStream(fn, FileMode.Open)
-            Dim settings As New XmlReaderSettings()
-            settings.DtdProcessing = DtdProcessing.Prohibit
-            settings.XmlResolver = Nothing
-            Dim xr As XmlReader = XmlReader.Create(fs, settings)
-            cls = CType(xs.Deserialize(xr), clsColorSetting)
-            xr.Close()
-            fs.Close()
+            Using fs As FileStream = New FileStream(fn, FileMode.Open)
+                Dim settings As New XmlReaderSettings()
+                settings.DtdProcessing = DtdProcessing.Prohibit
+                settings.XmlResolver = Nothing
+                Dim xr As XmlReader = XmlReader.Create(fs, settings)
+                cls = CType(xs.Deserialize(xr), clsColorSetting)
+                xr.Close()
+                fs.Close()
+            End Using
 
             GetColorSettingFile = cls
 
