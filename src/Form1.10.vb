@@ -12,7 +12,7 @@ Partial Public Class Form1
 
         ' The result starts as FILE_ERROR (-1), so only the two explicit assignments below can
         ' report anything else.
-        LoadXml = -1
+        LoadXml = AnalogConst.FILE_ERROR
 
         Try
             'xmlオブジェクト呼び出し
@@ -123,28 +123,28 @@ Partial Public Class Form1
                         ShowFixFlg = True
                         Me.cmdShowFixOn.Checked = True
                     Case AnalogConst.SHOW_FIX_LEFT_UP
-                        ' Corners put the form 17 px past the screen edge, the same 17 as
-                        ' SIZE_FIXED_SPACE. For example, a 1920 px wide screen and a 400 px form
-                        ' give Left = 1920 - 400 + 17 = 1537.
-                        Me.Left = -17
-                        Me.Top = -17
+                        ' Corners put the form SIZE_FIXED_SPACE (17 px) past the screen edge.
+                        ' For example, a 1920 px wide screen and a 400 px form give
+                        ' Left = 1920 - 400 + 17 = 1537.
+                        Me.Left = -AnalogConst.SIZE_FIXED_SPACE
+                        Me.Top = -AnalogConst.SIZE_FIXED_SPACE
                         ShowFixFlg = True
                         Me.cmdShowFixLeftUp.Checked = True
                     Case AnalogConst.SHOW_FIX_RIGHT_UP
                         ' Corners always use the primary screen's full bounds, whichever monitor
                         ' held the saved position.
-                        Me.Left = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width - Me.Width + 17
-                        Me.Top = -17
+                        Me.Left = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width - Me.Width + AnalogConst.SIZE_FIXED_SPACE
+                        Me.Top = -AnalogConst.SIZE_FIXED_SPACE
                         ShowFixFlg = True
                         Me.cmdShowFixRightUp.Checked = True
                     Case AnalogConst.SHOW_FIX_LEFT_DOWN
-                        Me.Left = -17
-                        Me.Top = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - Me.Height + 17
+                        Me.Left = -AnalogConst.SIZE_FIXED_SPACE
+                        Me.Top = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - Me.Height + AnalogConst.SIZE_FIXED_SPACE
                         ShowFixFlg = True
                         Me.cmdShowFixLeftDown.Checked = True
                     Case AnalogConst.SHOW_FIX_RIGHT_DOWN
-                        Me.Left = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width - Me.Width + 17
-                        Me.Top = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - Me.Height + 17
+                        Me.Left = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width - Me.Width + AnalogConst.SIZE_FIXED_SPACE
+                        Me.Top = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - Me.Height + AnalogConst.SIZE_FIXED_SPACE
                         ShowFixFlg = True
                         Me.cmdShowFixRightDown.Checked = True
                     ' An unknown value unfixes the form and keeps the saved position.

@@ -48,43 +48,43 @@ Partial Public Class Form1
             ' If another process already holds the name, the user is told and Application.Exit
             ' is requested. Load still runs on to the lines below in this call.
             If Not NewCreated Then
-                MessageBox.Show("Designer's Analogue Clock は既に起動しています。", "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(AnalogConst.MSG_MESSAGE_SYSTEM_ON, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Application.Exit()
             End If
 
             'ウィンドウ～ピクチャーボックスのサイズを定義
-            If Me.Height > 650 Then
-                Me.Width = 600
-                Me.Height = 600
-                pcb.Width = 600
-                pcb.Height = 600
+            If Me.Height > AnalogConst.SIZE_DEFAULT_BIG_CHACK Then
+                Me.Width = AnalogConst.SIZE_DEFAULT_X_BIG
+                Me.Height = AnalogConst.SIZE_DEFAULT_X_BIG
+                pcb.Width = AnalogConst.SIZE_DEFAULT_X_BIG
+                pcb.Height = AnalogConst.SIZE_DEFAULT_X_BIG
                 ' The path is inset 17 pixels on every side, so its width and height are the
                 ' size minus 34. For example, 400 gives 366.
-                pathStartX = 17
-                pathStartY = 17
-                pathWidth = 600 - 34
-                pathHeight = 600 - 34
-                NowClockSize = 600
-            ElseIf Me.Height >= 500 Then
-                Me.Width = 500
-                Me.Height = 500
-                pcb.Width = 500
-                pcb.Height = 500
-                pathStartX = 17
-                pathStartY = 17
-                pathWidth = 500 - 34
-                pathHeight = 500 - 34
-                NowClockSize = 500
+                pathStartX = AnalogConst.SIZE_FIXED_SPACE_X_BIG
+                pathStartY = AnalogConst.SIZE_FIXED_SPACE_X_BIG
+                pathWidth = AnalogConst.SIZE_FIXED_DEFAULT_X_BIG
+                pathHeight = AnalogConst.SIZE_FIXED_DEFAULT_X_BIG
+                NowClockSize = AnalogConst.SIZE_DEFAULT_X_BIG
+            ElseIf Me.Height >= AnalogConst.SIZE_DEFAULT_BIG Then
+                Me.Width = AnalogConst.SIZE_DEFAULT_BIG
+                Me.Height = AnalogConst.SIZE_DEFAULT_BIG
+                pcb.Width = AnalogConst.SIZE_DEFAULT_BIG
+                pcb.Height = AnalogConst.SIZE_DEFAULT_BIG
+                pathStartX = AnalogConst.SIZE_FIXED_SPACE_BIG
+                pathStartY = AnalogConst.SIZE_FIXED_SPACE_BIG
+                pathWidth = AnalogConst.SIZE_FIXED_DEFAULT_BIG
+                pathHeight = AnalogConst.SIZE_FIXED_DEFAULT_BIG
+                NowClockSize = AnalogConst.SIZE_DEFAULT_BIG
             Else
-                Me.Width = 400
-                Me.Height = 400
-                pcb.Width = 400
-                pcb.Height = 400
-                pathStartX = 17
-                pathStartY = 17
-                pathWidth = 400 - 34
-                pathHeight = 400 - 34
-                NowClockSize = 400
+                Me.Width = AnalogConst.SIZE_DEFAULT
+                Me.Height = AnalogConst.SIZE_DEFAULT
+                pcb.Width = AnalogConst.SIZE_DEFAULT
+                pcb.Height = AnalogConst.SIZE_DEFAULT
+                pathStartX = AnalogConst.SIZE_FIXED_SPACE
+                pathStartY = AnalogConst.SIZE_FIXED_SPACE
+                pathWidth = AnalogConst.SIZE_FIXED_DEFAULT
+                pathHeight = AnalogConst.SIZE_FIXED_DEFAULT
+                NowClockSize = AnalogConst.SIZE_DEFAULT
             End If
             ' These record the sizes chosen above. The numbers are taken after the
             ' assignments, not from the designer.
@@ -107,13 +107,13 @@ Partial Public Class Form1
             ' LoadXml returns -1 for a read error and 1 for no saved settings, and both load
             ' the defaults. Any other value keeps what was loaded. This must finish before
             ' makeClock, which reads the colour and design fields.
-            If intLoadXML = -1 Then
+            If intLoadXML = AnalogConst.FILE_ERROR Then
                 '設定エラー
-                MessageBox.Show("設定ファイルの読込にエラーが発生しました。" & vbNewLine & _
-                                              "デフォルト設定で実行します。", "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_XML_READ & vbNewLine & _
+                                              AnalogConst.MSG_MESSAGE_START_DEFAULT, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 'デフォルトセット
                 Call setAllDefault()
-            ElseIf intLoadXML = 1 Then
+            ElseIf intLoadXML = AnalogConst.FILE_NOTHING Then
                 '設定なし
                 Call setAllDefault()
             End If
@@ -122,7 +122,7 @@ Partial Public Class Form1
             makeClock()
 
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
             Exit Sub
         End Try
@@ -147,27 +147,27 @@ Partial Public Class Form1
             WorkShowTaskBarIcon = ShowTaskBarIcon
             Me.Opacity = 1.0
             ' Opacity level 0 goes with a fully opaque form (Opacity 1.0).
-            ShowOpacity = 0
+            ShowOpacity = AnalogConst.SHOW_OPACITY_NOTHING
             ClrSkeletonCheck()
             cmdSkeletonNoing.Checked = True
             ShowFixFlg = False
-            ShowFix = 0
+            ShowFix = AnalogConst.SHOW_FIX_OFF
             ClrShowFixCheck()
             cmdShowFixOff.Checked = True
             ShowClockFace = True
             cmdShowFaceOn.Checked = True
             cmdShowFaceOff.Checked = False
             '時計表示デザイン
-            ClockDesignInfo = 1
+            ClockDesignInfo = AnalogConst.DESIGN_INFO_DF
             ClrDesignInfoCheck()
             cmdDesignInfoDf.Checked = True
-            ClockDesignSecond = 0
+            ClockDesignSecond = AnalogConst.DESIGN_SECOND_ON
             ClrDesignSecondCheck()
             cmdDesignSecondDf.Checked = True
-            ClockDesignHandMotionH = 0
+            ClockDesignHandMotionH = AnalogConst.DESIGN_HAND_MOTION_H_AN
             ClrDesignHandMotionHCheck()
             cmdDesignHandMotionHFullA.Checked = True
-            ClockDesignHandMotionM = 0
+            ClockDesignHandMotionM = AnalogConst.DESIGN_HAND_MOTION_M_AN
             ClrDesignHandMotionMCheck()
             cmdDesignHandMotionMFullA.Checked = True
             '色設定
@@ -183,7 +183,7 @@ Partial Public Class Form1
             cmdMomentDelInTask.Checked = True
             ' Mode 1 hides the form to the tray until the icon is clicked. CommMomentErase
             ' never reads the wait time in this mode, and the time menu is disabled to match.
-            MomentErase = 1
+            MomentErase = AnalogConst.MOMENT_ERASE_TASK
             cmdMomentDelDbl.Enabled = True    '#→3.0.0.20
             cmdMomentDelCtrl.Enabled = True   '#→3.1.0.1
             cmdMomentDelTime.Enabled = False  '#→3.0.0.20
@@ -222,7 +222,7 @@ Partial Public Class Form1
             'コンポーネント0時刻を描画
             makeClock()
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
             Exit Sub
         End Try
@@ -248,7 +248,7 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
@@ -263,7 +263,7 @@ Partial Public Class Form1
             OnClickMouseY = e.Y
 
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
@@ -278,7 +278,7 @@ Partial Public Class Form1
             makeClock()
 
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
             Exit Sub
         End Try
@@ -291,7 +291,7 @@ Partial Public Class Form1
             Select Case MomentErase
 
                 'タスクトレイのみ
-                Case 1
+                Case AnalogConst.MOMENT_ERASE_TASK
                     ' The current icon visibility is saved, then the icon is forced on so a
                     ' tray click can bring the form back. This mode ignores SleepTime.
                     WorkShowTaskBarIcon = DesiNotifyIcon.Visible
@@ -299,7 +299,7 @@ Partial Public Class Form1
                     Me.Hide()
 
                 '表示無しのみ
-                Case 2
+                Case AnalogConst.MOMENT_ERASE_ON
                     Me.Visible = False
                     ' Sleep runs on the UI thread, so the app handles no input, timer ticks or
                     ' repaints until the wait ends.
@@ -307,7 +307,7 @@ Partial Public Class Form1
                     Me.Visible = True
 
                 '徐々に消える→表示無し→徐々に現れる
-                Case 3
+                Case AnalogConst.MOMENT_ERASE_ANI
                     '現在の透過を保存
                     Dim WorkOpacity As Double
                     ' The starting opacity is kept so the fade-in can end exactly where the
@@ -367,7 +367,7 @@ Partial Public Class Form1
                 Call CommMomentErase(MomentEraseTimeDoubleClick)
             End If
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
             Exit Sub
         End Try
@@ -386,7 +386,7 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
             Exit Sub
         End Try
@@ -418,7 +418,7 @@ Partial Public Class Form1
                 SaveXmlFile()
             End If
         Catch ex As Exception
-            MessageBox.Show("設定ファイルを自動保存できませんでした。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_XML_AUTO_SAVE & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Me.Close()
     End Sub
@@ -506,7 +506,7 @@ Partial Public Class Form1
 
             Select Case ClockDesignInfo
                 '目盛
-                Case 1, 2, 3
+                Case AnalogConst.DESIGN_INFO_DF, AnalogConst.DESIGN_INFO_LN, AnalogConst.DESIGN_INFO_OV
                     Dim i As Integer
                     Dim targetX, targetY As Integer
                     Dim desiX, desiY, innerY As Integer
@@ -526,7 +526,7 @@ Partial Public Class Form1
                         ' Design 1 draws long marks only at i = 3, 6, 9 and 12, which are the
                         ' 12, 9, 6 and 3 o'clock positions, and dots elsewhere. Design 2 draws
                         ' long marks everywhere. Design 3 draws dots everywhere.
-                        If (ClockDesignInfo = 1 And (i = 3 Or i = 6 Or i = 9 Or i = 12)) Or ClockDesignInfo = 2 Then
+                        If (ClockDesignInfo = AnalogConst.DESIGN_INFO_DF And (i = 3 Or i = 6 Or i = 9 Or i = 12)) Or ClockDesignInfo = AnalogConst.DESIGN_INFO_LN Then
                             penBase.Color = Color.FromArgb(200, clrClock)
                             penBase.Width = 5
                             With Grah
@@ -542,7 +542,7 @@ Partial Public Class Form1
                     Next
 
                 '数字
-                Case 4, 5, 6, 7
+                Case AnalogConst.DESIGN_INFO_NUM, AnalogConst.DESIGN_INFO_CH, AnalogConst.DESIGN_INFO_STAR, AnalogConst.DESIGN_INFO_ZOD
                     ' Index i sits at 30 × i degrees counter-clockwise from 3 o'clock, so
                     ' index 1 is the 2 o'clock label and index 3 is 12. Index 0 is never
                     ' drawn.
@@ -617,13 +617,13 @@ Partial Public Class Form1
                     ' Gothic font.
                     Select Case ClockSizeDiffer
                         Case 0
-                            If ClockDesignInfo = 4 Then
+                            If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Then
                                 NumberPointBase = NumberPoint
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 15, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 5 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_CH Then
                                 NumberPointBase = NumberPointRoman
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 15, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 6 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Then
                                 NumberPointBase = NumberPointWing
                                 fnt = New Font("Wingdings", 15, FontStyle.Regular)
                             Else
@@ -631,13 +631,13 @@ Partial Public Class Form1
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 15, FontStyle.Regular)
                             End If
                         Case 50
-                            If ClockDesignInfo = 4 Then
+                            If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Then
                                 NumberPointBase = NumberPoint
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 13, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 5 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_CH Then
                                 NumberPointBase = NumberPointRoman
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 13, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 6 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Then
                                 NumberPointBase = NumberPointWing
                                 fnt = New Font("Wingdings", 13, FontStyle.Regular)
                             Else
@@ -645,13 +645,13 @@ Partial Public Class Form1
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 13, FontStyle.Regular)
                             End If
                         Case 100
-                            If ClockDesignInfo = 4 Then
+                            If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Then
                                 NumberPointBase = NumberPoint
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 11, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 5 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_CH Then
                                 NumberPointBase = NumberPointRoman
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 11, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 6 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Then
                                 NumberPointBase = NumberPointWing
                                 fnt = New Font("Wingdings", 11, FontStyle.Regular)
                             Else
@@ -659,13 +659,13 @@ Partial Public Class Form1
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 11, FontStyle.Regular)
                             End If
                         Case 150
-                            If ClockDesignInfo = 4 Then
+                            If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Then
                                 NumberPointBase = NumberPoint
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 9, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 5 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_CH Then
                                 NumberPointBase = NumberPointRoman
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 9, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 6 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Then
                                 NumberPointBase = NumberPointWing
                                 fnt = New Font("Wingdings", 9, FontStyle.Regular)
                             Else
@@ -673,13 +673,13 @@ Partial Public Class Form1
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 9, FontStyle.Regular)
                             End If
                         Case 200
-                            If ClockDesignInfo = 4 Then
+                            If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Then
                                 NumberPointBase = NumberPoint
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 7, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 5 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_CH Then
                                 NumberPointBase = NumberPointRoman
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 7, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 6 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Then
                                 NumberPointBase = NumberPointWing
                                 fnt = New Font("Wingdings", 7, FontStyle.Regular)
                             Else
@@ -687,13 +687,13 @@ Partial Public Class Form1
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 7, FontStyle.Regular)
                             End If
                         Case Else
-                            If ClockDesignInfo = 4 Then
+                            If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Then
                                 NumberPointBase = NumberPoint
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 15, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 5 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_CH Then
                                 NumberPointBase = NumberPointRoman
                                 fnt = New Font("HGP創英角ｺﾞｼｯｸUB", 15, FontStyle.Regular)
-                            ElseIf ClockDesignInfo = 6 Then
+                            ElseIf ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Then
                                 NumberPointBase = NumberPointWing
                                 fnt = New Font("Wingdings", 15, FontStyle.Regular)
                             Else
@@ -726,7 +726,7 @@ Partial Public Class Form1
                         Dim two1, two2 As Single
                         ' Designs 4, 6 and 7 centre each upright label on radius r - r/8.6.
                         ' With r = 180 that is about 159.
-                        If ClockDesignInfo = 4 Or ClockDesignInfo = 6 Or ClockDesignInfo = 7 Then
+                        If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Or ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Or ClockDesignInfo = AnalogConst.DESIGN_INFO_ZOD Then
                             '回転なし
                             two1 = CType(ClineX + desiX - (sizeF.Width / 2), Single)
                             two2 = CType(ClineY - desiY - (sizeF.Height / 2), Single)
@@ -790,7 +790,7 @@ Partial Public Class Form1
             Call makeClockHour(Grah, targetHour, targetMinute)
             Call makeClockMinute(Grah, targetMinute, targetSecond)
             ' A second-hand design of 99 means no second hand is drawn.
-            If ClockDesignSecond <> 99 Then
+            If ClockDesignSecond <> AnalogConst.DESIGN_SECOND_OFF Then
                 Call makeClockSecond(Grah, targetSecond)
             End If
 

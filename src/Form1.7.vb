@@ -328,7 +328,7 @@ Partial Public Class Form1
 
             nAngle = 30 * ihour
             '分針が動く時時針も動く
-            If ClockDesignHandMotionH = 0 Then
+            If ClockDesignHandMotionH = AnalogConst.DESIGN_HAND_MOTION_H_AN Then
                 ' Smooth mode adds 0.5° per minute, so 3:30 gives 90 + 15 = 105°. With any other
                 ' ClockDesignHandMotionH value the hand jumps a full 30° on the hour.
                 nAngle = nAngle + ((30 * iMinute) / 60)
@@ -380,7 +380,7 @@ Partial Public Class Form1
         Try
 
             nAngle = 6 * iMinute
-            If ClockDesignHandMotionM = 0 Then
+            If ClockDesignHandMotionM = AnalogConst.DESIGN_HAND_MOTION_M_AN Then
                 ' Smooth mode adds 0.1° per second, so minute 15 and second 30 give 90 + 3 = 93°.
                 nAngle = nAngle + (6 * iSecond) / 60
             End If
@@ -403,7 +403,7 @@ Partial Public Class Form1
 
             ' Only when ClockDesignSecond is 99 does the minute hand get its own 8-px hub: a
             ' shadow, an outline disc and a 4-px centre. Otherwise this method draws no hub.
-            If ClockDesignSecond = 99 Then
+            If ClockDesignSecond = AnalogConst.DESIGN_SECOND_OFF Then
                 Dim bush As New SolidBrush(clrClockShadow)
                 Grah.FillEllipse(bush, ClineX - 4 + 3, ClineY - 4 + 3, 8, 8)
                 bush.Color = clrMinuteOut
@@ -554,7 +554,7 @@ Partial Public Class Form1
         Catch ex As Exception
 
             ' Any failure while resizing or redrawing shows the message and then closes the form.
-            MessageBox.Show("予期せぬエラーが発生しました。" + vbNewLine + ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM + vbNewLine + ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
 
         End Try
@@ -583,7 +583,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            MessageBox.Show("予期せぬエラーが発生しました。" + vbNewLine + ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM + vbNewLine + ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
 
         End Try
@@ -610,7 +610,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            MessageBox.Show("予期せぬエラーが発生しました。" + vbNewLine + ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM + vbNewLine + ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
 
         End Try
@@ -638,7 +638,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            MessageBox.Show("予期せぬエラーが発生しました。" + vbNewLine + ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM + vbNewLine + ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
 
         End Try
@@ -658,7 +658,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            MessageBox.Show("予期せぬエラーが発生しました。" + vbNewLine + ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM + vbNewLine + ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
 
         End Try
@@ -726,7 +726,7 @@ Partial Public Class Form1
         cmdSkeletonNoing.Checked = True
         Me.Opacity = 1
         ' ShowOpacity indexes 0 to 4 match Opacity 1, 0.85, 0.65, 0.45 and 0.25 in these handlers.
-        ShowOpacity = 0
+        ShowOpacity = AnalogConst.SHOW_OPACITY_NOTHING
 
     End Sub
 
@@ -738,7 +738,7 @@ Partial Public Class Form1
         ClrSkeletonCheck()
         cmdSkeletonStrong.Checked = True
         Me.Opacity = 0.85
-        ShowOpacity = 1
+        ShowOpacity = AnalogConst.SHOW_OPACITY_STRONG
 
     End Sub
 
@@ -750,7 +750,7 @@ Partial Public Class Form1
         ClrSkeletonCheck()
         cmdSkeletonNormal.Checked = True
         Me.Opacity = 0.65
-        ShowOpacity = 2
+        ShowOpacity = AnalogConst.SHOW_OPACITY_NORMAL
 
     End Sub
 
@@ -761,7 +761,7 @@ Partial Public Class Form1
         ClrSkeletonCheck()
         cmdSkeletonLight.Checked = True
         Me.Opacity = 0.45
-        ShowOpacity = 3
+        ShowOpacity = AnalogConst.SHOW_OPACITY_LIGHT
 
     End Sub
 
@@ -772,7 +772,7 @@ Partial Public Class Form1
         ClrSkeletonCheck()
         cmdSkeletonMostLight.Checked = True
         Me.Opacity = 0.25
-        ShowOpacity = 4
+        ShowOpacity = AnalogConst.SHOW_OPACITY_MOSTLIGHT
 
     End Sub
 
@@ -796,7 +796,7 @@ Partial Public Class Form1
         ShowFixFlg = False
         ' ShowFix codes are 0 off, 1 fixed where it is, 2 top-left, 3 top-right and 4 bottom-left.
         ' ShowFixFlg is True for every code except 0.
-        ShowFix = 0
+        ShowFix = AnalogConst.SHOW_FIX_OFF
         ClrShowFixCheck()
         cmdShowFixOff.Checked = True
 
@@ -808,7 +808,7 @@ Partial Public Class Form1
                             Handles cmdShowFixOn.Click
 
         ShowFixFlg = True
-        ShowFix = 1
+        ShowFix = AnalogConst.SHOW_FIX_ON
         ClrShowFixCheck()
         cmdShowFixOn.Checked = True
 
@@ -823,17 +823,17 @@ Partial Public Class Form1
 
             ' The form is placed 17 px beyond the left and top edges of the primary screen. The
             ' other corners mirror this with +17 past the right or bottom edge.
-            Me.Left = -17
-            Me.Top = -17
+            Me.Left = -AnalogConst.SIZE_FIXED_SPACE
+            Me.Top = -AnalogConst.SIZE_FIXED_SPACE
 
             ShowFixFlg = True
-            ShowFix = 2
+            ShowFix = AnalogConst.SHOW_FIX_LEFT_UP
             ClrShowFixCheck()
             cmdShowFixLeftUp.Checked = True
 
         Catch ex As Exception
 
-            MessageBox.Show("予期せぬエラーが発生しました。" + vbNewLine + ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM + vbNewLine + ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
 
         End Try
@@ -849,17 +849,17 @@ Partial Public Class Form1
 
             ' This uses the primary screen's full bounds and the current Me.Width. On a 1920-px
             ' screen with a 300-px form, Left becomes 1637.
-            Me.Left = Screen.PrimaryScreen.Bounds.Width - Me.Width + 17
-            Me.Top = -17
+            Me.Left = Screen.PrimaryScreen.Bounds.Width - Me.Width + AnalogConst.SIZE_FIXED_SPACE
+            Me.Top = -AnalogConst.SIZE_FIXED_SPACE
 
             ShowFixFlg = True
-            ShowFix = 3
+            ShowFix = AnalogConst.SHOW_FIX_RIGHT_UP
             ClrShowFixCheck()
             cmdShowFixRightUp.Checked = True
 
         Catch ex As Exception
 
-            MessageBox.Show("予期せぬエラーが発生しました。" + vbNewLine + ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM + vbNewLine + ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
 
         End Try
@@ -873,19 +873,19 @@ Partial Public Class Form1
 
         Try
 
-            Me.Left = -17
+            Me.Left = -AnalogConst.SIZE_FIXED_SPACE
             ' This depends on the current Me.Height, so the corner is only exact for the size in
             ' effect when it is chosen.
-            Me.Top = Screen.PrimaryScreen.Bounds.Height - Me.Height + 17
+            Me.Top = Screen.PrimaryScreen.Bounds.Height - Me.Height + AnalogConst.SIZE_FIXED_SPACE
 
             ShowFixFlg = True
-            ShowFix = 4
+            ShowFix = AnalogConst.SHOW_FIX_LEFT_DOWN
             ClrShowFixCheck()
             cmdShowFixLeftDown.Checked = True
 
         Catch ex As Exception
 
-            MessageBox.Show("予期せぬエラーが発生しました。" + vbNewLine + ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM + vbNewLine + ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
 
         End Try

@@ -23,16 +23,16 @@ Partial Public Class Form1
         ' pixels past the screen edge.
         Try
             'クロックを右下隅に移動する
-            Me.Left = (Screen.PrimaryScreen.Bounds.Width - Me.Width) + 17
+            Me.Left = (Screen.PrimaryScreen.Bounds.Width - Me.Width) + AnalogConst.SIZE_FIXED_SPACE
             ' Top gets the same 17-pixel offset. A 1080-pixel-high screen and a 200-pixel-high
             ' form give Top = 880 + 17 = 897.
-            Me.Top = (Screen.PrimaryScreen.Bounds.Height - Me.Height) + 17
+            Me.Top = (Screen.PrimaryScreen.Bounds.Height - Me.Height) + AnalogConst.SIZE_FIXED_SPACE
 
             '固定に設定する
             ShowFixFlg = True
             ' 5 is the code this handler stores in ShowFix for the bottom-right corner, alongside
             ' ShowFixFlg to mark the position as fixed.
-            ShowFix = 5
+            ShowFix = AnalogConst.SHOW_FIX_RIGHT_DOWN
 
             '他のチェックをクリアする
             ClrShowFixCheck()
@@ -42,8 +42,8 @@ Partial Public Class Form1
 
         Catch ex As Exception
             ' Any failure while moving shows the message and then closes the form.
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbCrLf & ex.Message, _
-                "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbCrLf & ex.Message, _
+                AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' The form closes even though the position may already have changed.
             Me.Close()
         End Try
@@ -121,7 +121,7 @@ Partial Public Class Form1
         ClrDesignInfoCheck()
 
         '標準に設定
-        ClockDesignInfo = 1
+        ClockDesignInfo = AnalogConst.DESIGN_INFO_DF
 
         '自身にチェックを入れる
         cmdDesignInfoDf.Checked = True
@@ -140,7 +140,7 @@ Partial Public Class Form1
         ClrDesignInfoCheck()
 
         '短針追尾に設定
-        ClockDesignInfo = 2
+        ClockDesignInfo = AnalogConst.DESIGN_INFO_LN
 
         '自身にチェックを入れる
         cmdDesignInfoLn.Checked = True
@@ -159,7 +159,7 @@ Partial Public Class Form1
         ClrDesignInfoCheck()
 
         '短針覆目に設定
-        ClockDesignInfo = 3
+        ClockDesignInfo = AnalogConst.DESIGN_INFO_OV
 
         '自身にチェックを入れる
         cmdDesignInfoOv.Checked = True
@@ -178,7 +178,7 @@ Partial Public Class Form1
         ClrDesignInfoCheck()
 
         '数字に設定
-        ClockDesignInfo = 4
+        ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM
 
         '自身にチェックを入れる
         cmdDesignInfoNum.Checked = True
@@ -197,7 +197,7 @@ Partial Public Class Form1
         ClrDesignInfoCheck()
 
         '漢数字に設定
-        ClockDesignInfo = 5
+        ClockDesignInfo = AnalogConst.DESIGN_INFO_CH
 
         '自身にチェックを入れる
         cmdDesignInfoCh.Checked = True
@@ -216,7 +216,7 @@ Partial Public Class Form1
         ClrDesignInfoCheck()
 
         '星に設定
-        ClockDesignInfo = 6
+        ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR
 
         '自身にチェックを入れる
         cmdDesignInfoStar.Checked = True
@@ -235,7 +235,7 @@ Partial Public Class Form1
         ClrDesignInfoCheck()
 
         '十二星座に設定
-        ClockDesignInfo = 7
+        ClockDesignInfo = AnalogConst.DESIGN_INFO_ZOD
 
         '自身にチェックを入れる
         cmdDesignInfoZod.Checked = True
@@ -254,7 +254,7 @@ Partial Public Class Form1
         ClrDesignInfoCheck()
 
         'なしに設定
-        ClockDesignInfo = 8
+        ClockDesignInfo = AnalogConst.DESIGN_INFO_NO
 
         '自身にチェックを入れる
         cmdDesignInfoNo.Checked = True
@@ -284,7 +284,7 @@ Partial Public Class Form1
         ClrDesignHandMotionHCheck()
 
         '普通に滑らかに動くを設定
-        ClockDesignHandMotionH = 0
+        ClockDesignHandMotionH = AnalogConst.DESIGN_HAND_MOTION_H_AN
 
         '自身にチェックを入れる
         cmdDesignHandMotionHFullA.Checked = True
@@ -303,8 +303,8 @@ Partial Public Class Form1
         ' setting. Only OK changes the code and the ticks; Cancel leaves the previous tick in
         ' place. The minute-hand digital item switches without this prompt.
         Dim dlgrst As DialogResult = _
-            MessageBox.Show("時針をデジタル風に設定すると、時間を勘違いしやすいので、ご注意下さい。", _
-            "Designer's Analogue Clock", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_HOURHAND_DIGITAL, _
+            AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OKCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
 
         'OKを選択したのならば処理する
         If dlgrst = Windows.Forms.DialogResult.OK Then
@@ -313,7 +313,7 @@ Partial Public Class Form1
             ClrDesignHandMotionHCheck()
 
             'デジタル風に設定
-            ClockDesignHandMotionH = 1
+            ClockDesignHandMotionH = AnalogConst.DESIGN_HAND_MOTION_H_DI
 
             '自身にチェックを入れる
             cmdDesignHandMotionHDig.Checked = True
@@ -345,7 +345,7 @@ Partial Public Class Form1
         ClrDesignHandMotionMCheck()
 
         '普通に滑らかに動くを設定
-        ClockDesignHandMotionM = 0
+        ClockDesignHandMotionM = AnalogConst.DESIGN_HAND_MOTION_M_AN
 
         '自身にチェックを入れる
         cmdDesignHandMotionMFullA.Checked = True
@@ -364,7 +364,7 @@ Partial Public Class Form1
         ClrDesignHandMotionMCheck()
 
         'デジタルに設定
-        ClockDesignHandMotionM = 1
+        ClockDesignHandMotionM = AnalogConst.DESIGN_HAND_MOTION_M_DI
 
         '自身にチェックを入れる
         cmdDesignHandMotionMDig.Checked = True
@@ -395,7 +395,7 @@ Partial Public Class Form1
         ClrDesignSecondCheck()
 
         '標準に設定
-        ClockDesignSecond = 0
+        ClockDesignSecond = AnalogConst.DESIGN_SECOND_ON
 
         '自身にチェックを入れる
         cmdDesignSecondDf.Checked = True
@@ -414,7 +414,7 @@ Partial Public Class Form1
         ClrDesignSecondCheck()
 
         'なしに設定
-        ClockDesignSecond = 99
+        ClockDesignSecond = AnalogConst.DESIGN_SECOND_OFF
 
         '自身にチェックを入れる
         cmdDesignSecondNo.Checked = True
@@ -457,7 +457,7 @@ Partial Public Class Form1
 
         ' Mode 1 is the tray. Dbl and Ctrl stay usable but the delay menu is disabled, so the
         ' delays cannot be changed while this mode is selected.
-        MomentErase = 1
+        MomentErase = AnalogConst.MOMENT_ERASE_TASK
 
         ' The three Enabled lines are the only thing that differs between the mode handlers apart
         ' from the code. Each handler sets all three, so the enabled state never depends on the
@@ -483,7 +483,7 @@ Partial Public Class Form1
         cmdMomentDelOn.Checked = True
 
         ' Mode 2, immediate erase, enables all three dependent menus.
-        MomentErase = 2
+        MomentErase = AnalogConst.MOMENT_ERASE_ON
 
         cmdMomentDelDbl.Enabled = True
         cmdMomentDelCtrl.Enabled = True
@@ -506,7 +506,7 @@ Partial Public Class Form1
         cmdMomentDelAni.Checked = True
 
         ' Mode 3, animated erase, enables the same menus as mode 2.
-        MomentErase = 3
+        MomentErase = AnalogConst.MOMENT_ERASE_ANI
 
         cmdMomentDelDbl.Enabled = True
         cmdMomentDelCtrl.Enabled = True
@@ -531,7 +531,7 @@ Partial Public Class Form1
         ' Mode 4 means no erasing. Disabling the menus does not clear their ticks or
         ' MomentEraseDoubleClick and MomentEraseCtrlMove. Those values are still in effect when
         ' another mode enables the menus again.
-        MomentErase = 4
+        MomentErase = AnalogConst.MOMENT_ERASE_OFF
 
         cmdMomentDelDbl.Enabled = False
         cmdMomentDelCtrl.Enabled = False
@@ -1139,7 +1139,7 @@ Partial Public Class Form1
     Private Function LoadColorXMLFile() As Integer
 
         ' The result starts at -1, so any exit before a later assignment reports an error.
-        LoadColorXMLFile = -1
+        LoadColorXMLFile = AnalogConst.FILE_ERROR
 
         Try
             'XMLファイル操作クラスのインスタンス生成
@@ -1155,7 +1155,7 @@ Partial Public Class Form1
             ' The file is looked up under a fixed name in the folder of the running assembly, not
             ' the current directory. Starting the clock from another folder still looks in the
             ' same place.
-            Dim setFileName As String = exedir & "\OriginalColorSet.xml"
+            Dim setFileName As String = exedir & AnalogConst.FILE_COLOR_SETTING_NAME
             ' File.Exists returns False instead of throwing when the path cannot be checked, for
             ' example without permission. Such cases also come back as 1, "no file".
             Dim bolFile As Boolean = System.IO.File.Exists(setFileName)
@@ -1196,16 +1196,16 @@ Partial Public Class Form1
                 End With
 
                 ' 0 is returned only after all nine colours have been assigned.
-                LoadColorXMLFile = 0
+                LoadColorXMLFile = AnalogConst.FILE_OK
             Else
                 '読込失敗（ファイルなし）
-                LoadColorXMLFile = 1
+                LoadColorXMLFile = AnalogConst.FILE_NOTHING
             End If
 
         Catch ex As Exception
             ' Every exception while reading becomes -1 here, so callers get a code and no
             ' exception leaves this function.
-            LoadColorXMLFile = -1
+            LoadColorXMLFile = AnalogConst.FILE_ERROR
         End Try
 
     End Function
@@ -1220,7 +1220,7 @@ Partial Public Class Form1
 
         ' The result starts at -1, so an exception raised before LoadColorXMLFile returns still
         ' leaves a non-zero result for the caller.
-        setCustomColor = -1
+        setCustomColor = AnalogConst.FILE_ERROR
 
         Try
             'オリジナルテーマ色設定のファイルを読み込んで設定する
@@ -1229,17 +1229,17 @@ Partial Public Class Form1
             ' 1 and -1 each show their own message and leave with that value still as the result.
             ' 0 falls through with nothing more to do.
             Select Case setCustomColor
-                Case 1          '色設定ファイルなし，処理中断
+                Case AnalogConst.FILE_NOTHING   '色設定ファイルなし，処理中断
 
-                    MessageBox.Show("オリジナルテーマ色の設定ファイルが存在していません。", _
-                        "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    MessageBox.Show(AnalogConst.MSG_MESSAGE_COLOR_XML_NOTHING, _
+                        AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
                     ' Exit Function keeps the 1 stored by the assignment above as the result.
                     Exit Function
-                Case -1         'エラー発生
+                Case AnalogConst.FILE_ERROR     'エラー発生
 
-                    MessageBox.Show("オリジナルテーマ色設定ファイルの読込にエラーが発生しました。", _
-                        "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_COLOR_XML_READ, _
+                        AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                     ' Exit Function keeps -1 as the result.
                     Exit Function
@@ -1251,8 +1251,8 @@ Partial Public Class Form1
         Catch ex As Exception
             ' An exception not handled inside LoadColorXMLFile closes the form. The result is not
             ' reset, so it stays at whatever value was stored before the failure.
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbCrLf & ex.Message, _
-                "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbCrLf & ex.Message, _
+                AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Me.Close()
         End Try
     End Function
@@ -1419,8 +1419,7 @@ Partial Public Class Form1
         ' The file is loaded before any tick is cleared. When it is missing or fails to load,
         ' setCustomColor has already shown its message, and the previous theme's ticks and flags
         ' stay as they were.
-        Dim rst As Integer = setCustomColor()
-        If rst <> 0 Then
+        If setCustomColor() <> AnalogConst.FILE_OK Then
             ' Any non-zero result, 1 or -1, stops here, so the custom item is never ticked unless
             ' the load returned 0.
             Exit Sub

@@ -468,15 +468,15 @@ Partial Public Class Form1
         Try
             Dim res As DialogResult
             ' Nothing is written unless the user answers Yes.
-            res = MessageBox.Show("現在の色情報をオリジナルテーマとして保存しますか？", "Designer's Analogue Clock", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            res = MessageBox.Show(AnalogConst.MSG_MESSAGE_COLOR_SAVE, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             If res = DialogResult.Yes Then
                 SaveColorXmlFile()
                 ' This message appears only after SaveColorXmlFile returns. If it throws, control
                 ' goes to the Catch and the user sees the error text instead.
-                MessageBox.Show("現在の色情報をオリジナルテーマとして保存しました。", "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(AnalogConst.MSG_MESSAGE_COLOR_XML_SAVED, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
@@ -492,11 +492,11 @@ Partial Public Class Form1
                 ' Turning auto-save off tells the user the settings are not yet in the file and
                 ' offers to write them now.
                 Dim res As DialogResult
-                res = MessageBox.Show("自動保存機能が解除されましたが、まだ設定ファイルに保存されていません。" & vbNewLine & _
-                "ここで保存しますか？", "Designer's Analogue Clock", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+                res = MessageBox.Show(AnalogConst.MSG_MESSAGE_AUTO_SAVE & vbNewLine & _
+                AnalogConst.MSG_MESSAGE_AUTO_SAVE_IN_HERE, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If res = DialogResult.Yes Then
                     SaveXmlFile()
-                    MessageBox.Show("現在の設定をファイルに保存しました。", "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show(AnalogConst.MSG_MESSAGE_XML_SAVED, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     ' On No the settings file is not touched here, so the off state is not written
                     ' to it by this handler.
@@ -508,7 +508,7 @@ Partial Public Class Form1
                 XMLAutoSave = True
             End If
         Catch ex As Exception
-            MessageBox.Show("予期せぬエラーが発生しました。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
@@ -517,11 +517,11 @@ Partial Public Class Form1
         Try
             ' A manual save works whether or not auto-save is on.
             SaveXmlFile()
-            MessageBox.Show("現在の設定をファイルに保存しました。", "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_XML_SAVED, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             ' Failures here get their own message naming the settings file, unlike the general
             ' error text in the other handlers.
-            MessageBox.Show("設定ファイルを保存できませんでした。" & vbNewLine & ex.Message, "Designer's Analogue Clock", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_XML_SAVE & vbNewLine & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
