@@ -184,9 +184,9 @@ Partial Public Class Form1
             ' Mode 1 hides the form to the tray until the icon is clicked. CommMomentErase
             ' never reads the wait time in this mode, and the time menu is disabled to match.
             MomentErase = AnalogConst.MOMENT_ERASE_TASK
-            cmdMomentDelDbl.Enabled = True    '#→3.0.0.20
-            cmdMomentDelCtrl.Enabled = True   '#→3.1.0.1
-            cmdMomentDelTime.Enabled = False  '#→3.0.0.20
+            cmdMomentDelDbl.Enabled = True
+            cmdMomentDelCtrl.Enabled = True
+            cmdMomentDelTime.Enabled = False
             cmdMomentDelDbl.Checked = True
             MomentEraseDoubleClick = True
             cmdMomentDelCtrl.Checked = True
