@@ -25,11 +25,10 @@ Partial Public Class Form1
             ' two must stay in step.
             Dim fn As String = Path.GetDirectoryName(asm.Location) + AnalogConst.FILE_XML_SETTING_NAME
             'ファイル存在チェック
-            Dim flg As Boolean = File.Exists(fn)
 
             ' A missing file is not treated as an error. It returns FILE_NOTHING and leaves every
             ' current setting and menu tick as it was.
-            If flg Then
+            If File.Exists(fn) Then
                 'ファイルが存在したら取り込み
                 Dim clsX As clsXmlItem
                 ' Any exception from here on lands in the Catch and returns FILE_ERROR. Settings
@@ -483,10 +482,9 @@ Partial Public Class Form1
         Try
 
             'ブラウザ起動
-            Dim url As String = AnalogConst.URL_HOME_PAGE
             ' Passing a URL to Process.Start opens it through the shell's default handler. A
             ' failure is reported, but the form stays open.
-            System.Diagnostics.Process.Start(url)
+            System.Diagnostics.Process.Start(AnalogConst.URL_HOME_PAGE)
 
         Catch ex As Exception
             MessageBox.Show(AnalogConst.MSG_MESSAGE_ERR_SYSTEM & vbCrLf & ex.Message, AnalogConst.MSG_TITLE_NAME_COMMON, MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -452,14 +452,12 @@ Partial Public Class Form1
 
             'ペン記録
             Dim penBase As New Pen(clrClockShadow)
-            Dim penoo As Pen
 
             'ベース描画
-            penoo = penBase
-            penoo.Color = clrClock
-            penoo.Width = 8
+            penBase.Color = clrClock
+            penBase.Width = 8
             With Grah
-                .DrawEllipse(penoo, 20, 20, 2 * r, 2 * r)
+                .DrawEllipse(penBase, 20, 20, 2 * r, 2 * r)
             End With
 
             Dim brushElipce As Drawing.SolidBrush
@@ -468,8 +466,8 @@ Partial Public Class Form1
             Dim ellipseMin, ellipseMax As Single
             ' The face disc has four fifths of the ring radius. With r = 180 its radius is 144
             ' and its diameter 288.
-            ellipseMin = CType((r - (r * 1 / 5)), Single)
-            ellipseMax = CType((2 * (r - (r * 1 / 5))), Single)
+            ellipseMin = r - (r * 1 / 5)
+            ellipseMax = 2 * (r - (r * 1 / 5))
 
             '文字盤
             Grah.FillEllipse(brushElipce, ClineX - ellipseMin, ClineY - ellipseMin, ellipseMax, ellipseMax)
@@ -728,8 +726,8 @@ Partial Public Class Form1
                         ' With r = 180 that is about 159.
                         If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Or ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Or ClockDesignInfo = AnalogConst.DESIGN_INFO_ZOD Then
                             '回転なし
-                            two1 = CType(ClineX + desiX - (sizeF.Width / 2), Single)
-                            two2 = CType(ClineY - desiY - (sizeF.Height / 2), Single)
+                            two1 = ClineX + desiX - (sizeF.Width / 2)
+                            two2 = ClineY - desiY - (sizeF.Height / 2)
                             Grah.DrawString(NumberPointBase(i), fnt, brush, two1, two2, sf)
                         Else
                             ' The transform is reset before each translate and rotate so the

@@ -1158,9 +1158,7 @@ Partial Public Class Form1
             Dim setFileName As String = exedir & AnalogConst.FILE_COLOR_SETTING_NAME
             ' File.Exists returns False instead of throwing when the path cannot be checked, for
             ' example without permission. Such cases also come back as 1, "no file".
-            Dim bolFile As Boolean = System.IO.File.Exists(setFileName)
-
-            If (bolFile) Then
+            If System.IO.File.Exists(setFileName) Then
                 'ファイルが存在すれば、色設定を読み込む
                 Dim clrCnf As clsColorSetting = xcnf.GetColorSettingFile()
 
