@@ -460,8 +460,8 @@ Partial Public Class Form1
                 .DrawEllipse(penBase, 20, 20, 2 * r, 2 * r)
             End With
 
-            Dim brushElipce As Drawing.SolidBrush
-            brushElipce = New Drawing.SolidBrush(clrClockBack)
+            Dim brushEllipse As Drawing.SolidBrush
+            brushEllipse = New Drawing.SolidBrush(clrClockBack)
 
             Dim ellipseMin, ellipseMax As Single
             ' The face disc has four fifths of the ring radius. With r = 180 its radius is 144
@@ -470,7 +470,7 @@ Partial Public Class Form1
             ellipseMax = 2 * (r - (r * 1 / 5))
 
             '文字盤
-            Grah.FillEllipse(brushElipce, ClineX - ellipseMin, ClineY - ellipseMin, ellipseMax, ellipseMax)
+            Grah.FillEllipse(brushEllipse, ClineX - ellipseMin, ClineY - ellipseMin, ellipseMax, ellipseMax)
 
             ' The markings are drawn before the hands, so the hands lie on top.
             makeClockTimeInfo(Grah)
@@ -483,7 +483,7 @@ Partial Public Class Form1
             newGraphics = pcb.CreateGraphics
             newGraphics.DrawImage(bmp, 0, 0)
             newGraphics.Dispose()
-            brushElipce.Dispose()
+            brushEllipse.Dispose()
             penBase.Dispose()
             Grah.Dispose()
             bmp.Dispose()
@@ -506,20 +506,19 @@ Partial Public Class Form1
                 '目盛
                 Case AnalogConst.DESIGN_INFO_DF, AnalogConst.DESIGN_INFO_LN, AnalogConst.DESIGN_INFO_OV
                     Dim i As Integer
-                    Dim targetX, targetY As Integer
+                    Dim nAngle, innerX As Integer
                     Dim desiX, desiY, innerY As Integer
                     For i = 1 To 12
                         ' The angle is 30 × i degrees counter-clockwise from 3 o'clock, and y
                         ' is subtracted because screen y grows downward. So i = 3 is 12
                         ' o'clock and i = 12 is 3 o'clock.
-                        targetX = 30 * i
-                        Dim Rad As Double = targetX / (180 / Math.PI)
+                        nAngle = 30 * i
+                        Dim Rad As Double = nAngle / (180 / Math.PI)
                         desiX = Math.Cos(Rad) * r
                         desiY = Math.Sin(Rad) * r
-                        ' Despite their names, targetY and innerY hold the x and y of the
-                        ' inner end of a mark, at r - r/9. With r = 180 a mark runs from
-                        ' radius 160 to 180.
-                        targetY = Math.Cos(Rad) * (r - r / 9)
+                        ' innerX and innerY hold the x and y of the inner end of a mark, at
+                        ' r - r/9. With r = 180 a mark runs from radius 160 to 180.
+                        innerX = Math.Cos(Rad) * (r - r / 9)
                         innerY = Math.Sin(Rad) * (r - r / 9)
                         ' Design 1 draws long marks only at i = 3, 6, 9 and 12, which are the
                         ' 12, 9, 6 and 3 o'clock positions, and dots elsewhere. Design 2 draws
@@ -528,14 +527,14 @@ Partial Public Class Form1
                             penBase.Color = Color.FromArgb(200, clrClock)
                             penBase.Width = 5
                             With Grah
-                                .DrawLine(penBase, ClineX + targetY, ClineY - innerY, ClineX + desiX, ClineY - desiY)
+                                .DrawLine(penBase, ClineX + innerX, ClineY - innerY, ClineX + desiX, ClineY - desiY)
                             End With
                         Else
                             penBase.Color = clrTimeInfoOther
                             penBase.Width = 6
                             ' A 2×1 ellipse stroked with a 6-pixel pen draws a small round
                             ' dot.
-                            Grah.DrawEllipse(penBase, ClineX + targetY - 1, CType((ClineY - innerY) - 0.5, Single), 2, 1)
+                            Grah.DrawEllipse(penBase, ClineX + innerX - 1, CType((ClineY - innerY) - 0.5, Single), 2, 1)
                         End If
                     Next
 
@@ -713,22 +712,22 @@ Partial Public Class Form1
                     r_turn = 420
 
                     For i = 1 To 12
-                        Dim targetX As Integer
+                        Dim nAngle As Integer
                         Dim desiX, desiY As Single
-                        targetX = 30 * i
-                        Dim Rad As Double = targetX / (180 / Math.PI)
+                        nAngle = 30 * i
+                        Dim Rad As Double = nAngle / (180 / Math.PI)
                         desiX = Math.Cos(Rad) * (r - r / 8.6)
                         desiY = Math.Sin(Rad) * (r - r / 8.6)
                         Dim sizeF As System.Drawing.SizeF
                         sizeF = Grah.MeasureString(NumberPointBase(i), fnt)
-                        Dim two1, two2 As Single
+                        Dim labelX, labelY As Single
                         ' Designs 4, 6 and 7 centre each upright label on radius r - r/8.6.
                         ' With r = 180 that is about 159.
                         If ClockDesignInfo = AnalogConst.DESIGN_INFO_NUM Or ClockDesignInfo = AnalogConst.DESIGN_INFO_STAR Or ClockDesignInfo = AnalogConst.DESIGN_INFO_ZOD Then
                             '回転なし
-                            two1 = ClineX + desiX - (sizeF.Width / 2)
-                            two2 = ClineY - desiY - (sizeF.Height / 2)
-                            Grah.DrawString(NumberPointBase(i), fnt, brush, two1, two2, sf)
+                            labelX = ClineX + desiX - (sizeF.Width / 2)
+                            labelY = ClineY - desiY - (sizeF.Height / 2)
+                            Grah.DrawString(NumberPointBase(i), fnt, brush, labelX, labelY, sf)
                         Else
                             ' The transform is reset before each translate and rotate so the
                             ' rotations do not add up from one label to the next.

@@ -9,18 +9,18 @@ Partial Public Class Form1
         Dim nHeight As Integer
         Dim Hsize As Integer
         Dim Wsize As Integer
-        Dim Total As Integer
+        Dim Vsize As Integer
         Dim Area() As Point
 
         Dim nY1 As Integer
         Dim nY2 As Integer
 
-        Dim sbsFualColor As SolidBrush
+        Dim sbsPupilColor As SolidBrush
         Dim fX As Single
         Dim fY As Single
         Dim fWidth As Single
 
-        Dim RsbsFualColor As SolidBrush
+        Dim RsbsPupilColor As SolidBrush
         Dim Rfx As Single
         Dim Rfy As Single
         Dim Rfwidth As Single
@@ -28,7 +28,7 @@ Partial Public Class Form1
 
         Dim Y1 As Integer
         Dim Y2 As Integer
-        Dim UsbsFualColor As SolidBrush
+        Dim UsbsPupilColor As SolidBrush
         Dim Ux As Single
         Dim Uy As Single
         Dim Uwidth As Single
@@ -36,7 +36,7 @@ Partial Public Class Form1
 
         Dim UY1 As Integer
         Dim UY2 As Integer
-        Dim UUsbsFualColor As SolidBrush
+        Dim UUsbsPupilColor As SolidBrush
         Dim UUx As Single
         Dim UUy As Single
         Dim UUwidth As Single
@@ -65,13 +65,13 @@ Partial Public Class Form1
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 4
-                        Total = r / 5
+                        Vsize = r / 5
                         ' An arc starting at 0° and sweeping 180° is the lower half of its
                         ' ellipse, because GDI+ angles run clockwise on a y-down screen. That
                         ' gives a "U" shape. Starting at 180° instead, as for hours 8 and 9, gives
                         ' the upper half, an arch.
-                        Grah.DrawArc(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Total, 0, 180)
-                        Grah.DrawArc(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Total, 0, 180)
+                        Grah.DrawArc(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Vsize, 0, 180)
+                        Grah.DrawArc(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Vsize, 0, 180)
 
                         Wsize = r / 3
                         ' Hsize is half the mouth width, so the mouth sits about ClineX. With r =
@@ -79,46 +79,46 @@ Partial Public Class Form1
                         ' spans ClineX - 16 to ClineX + 17.
                         Hsize = Wsize / 2
                         nHeight = r / 3
-                        Total = r / 6
-                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total)
+                        Vsize = r / 6
+                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize)
 
                     Case Is = 2, 3, 4, 5
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 4
-                        Total = r / 5
-                        Grah.DrawArc(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Total, 0, 180)
-                        Grah.DrawArc(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Total, 0, 180)
+                        Vsize = r / 5
+                        Grah.DrawArc(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Vsize, 0, 180)
+                        Grah.DrawArc(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Vsize, 0, 180)
 
                         Wsize = r / 4
                         Hsize = Wsize / 2
                         nHeight = r / 3
-                        Total = r / 5
-                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total)
+                        Vsize = r / 5
+                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize)
 
                     Case Is = 8, 9
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 4
-                        Total = r / 5
-                        Grah.DrawArc(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Total, 180, 180)
-                        Grah.DrawArc(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Total, 180, 180)
+                        Vsize = r / 5
+                        Grah.DrawArc(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Vsize, 180, 180)
+                        Grah.DrawArc(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Vsize, 180, 180)
 
                         Wsize = r / 3
                         Hsize = Wsize / 2
                         nHeight = r / 4
-                        Total = r / 5
-                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total, 0, 180)
+                        Vsize = r / 5
+                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize, 0, 180)
 
                     Case Is = 10, 11
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 4
-                        Total = r / 5
-                        Grah.DrawArc(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Total, 180, 180)
+                        Vsize = r / 5
+                        Grah.DrawArc(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Vsize, 180, 180)
 
-                        nY1 = ClineY - nHeight + (Total / 2)
-                        nY2 = ClineY - nHeight + Total
+                        nY1 = ClineY - nHeight + (Vsize / 2)
+                        nY2 = ClineY - nHeight + Vsize
 
                         ' These three points make a "<" whose tip is at the right eye's inner
                         ' edge, mid-height. It takes the place of the right eye.
@@ -132,50 +132,50 @@ Partial Public Class Form1
                         Wsize = r / 3
                         Hsize = Wsize / 2
                         nHeight = r / 4
-                        Total = r / 5
-                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total, 0, 180)
+                        Vsize = r / 5
+                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize, 0, 180)
 
                     Case Is = 12
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 4
-                        Total = r / 4
+                        Vsize = r / 4
 
-                        Grah.DrawEllipse(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Total)
-                        Grah.DrawEllipse(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Total)
+                        Grah.DrawEllipse(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Vsize)
+                        Grah.DrawEllipse(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Vsize)
 
-                        sbsFualColor = New SolidBrush(clrFace)
+                        sbsPupilColor = New SolidBrush(clrFace)
 
                         ' For the left eye fX is measured leftwards from ClineX, and for the right
                         ' eye it is Hsize, so both pupils start at their eye's left edge.
                         fX = Hsize + Wsize
                         fY = nHeight
-                        ' Pupils are Total - r / 19 across and share the eye box's top-left
+                        ' Pupils are Vsize - r / 19 across and share the eye box's top-left
                         ' corner, so the gap is left only at the right and bottom. With r = 100
                         ' that is 25 - 5.26 = 19.74 px.
-                        fWidth = Total - r / 19
+                        fWidth = Vsize - r / 19
 
-                        Grah.FillEllipse(sbsFualColor, ClineX - fX, ClineY - fY, fWidth, fWidth)
+                        Grah.FillEllipse(sbsPupilColor, ClineX - fX, ClineY - fY, fWidth, fWidth)
                         fX = Hsize
-                        Grah.FillEllipse(sbsFualColor, ClineX + fX, ClineY - fY, fWidth, fWidth)
-                        sbsFualColor.Dispose()
+                        Grah.FillEllipse(sbsPupilColor, ClineX + fX, ClineY - fY, fWidth, fWidth)
+                        sbsPupilColor.Dispose()
 
                         Wsize = r / 4
                         Hsize = Wsize / 2
                         nHeight = r / 3
-                        Total = r / 5
-                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total)
+                        Vsize = r / 5
+                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize)
 
                     Case Is = 13, 14
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 4
-                        Total = r / 4
+                        Vsize = r / 4
 
-                        Grah.DrawEllipse(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Total)
+                        Grah.DrawEllipse(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Vsize)
 
-                        Y1 = ClineY - nHeight + (Total / 2)
-                        Y2 = ClineY - nHeight + Total
+                        Y1 = ClineY - nHeight + (Vsize / 2)
+                        Y2 = ClineY - nHeight + Vsize
 
                         RArea = New Point() _
                            {New Point(ClineX + Hsize + Wsize, ClineY - nHeight), _
@@ -184,29 +184,29 @@ Partial Public Class Form1
 
                         Grah.DrawLines(pnFace, RArea)
 
-                        RsbsFualColor = New SolidBrush(clrFace)
+                        RsbsPupilColor = New SolidBrush(clrFace)
 
                         Rfx = Hsize + Wsize
                         Rfy = nHeight
-                        Rfwidth = Total - r / 19
+                        Rfwidth = Vsize - r / 19
 
-                        Grah.FillEllipse(RsbsFualColor, ClineX - Rfx, ClineY - Rfy, Rfwidth, Rfwidth)
-                        RsbsFualColor.Dispose()
+                        Grah.FillEllipse(RsbsPupilColor, ClineX - Rfx, ClineY - Rfy, Rfwidth, Rfwidth)
+                        RsbsPupilColor.Dispose()
 
                         Wsize = r / 3
                         Hsize = Wsize / 2
                         nHeight = r / 4
-                        Total = r / 5
-                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total, 0, 180)
+                        Vsize = r / 5
+                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize, 0, 180)
 
                     Case Is = 15, 16
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 4
-                        Total = r / 4
+                        Vsize = r / 4
 
-                        UY1 = ClineY - nHeight + (Total / 2)
-                        UY2 = ClineY - nHeight + Total
+                        UY1 = ClineY - nHeight + (Vsize / 2)
+                        UY2 = ClineY - nHeight + Vsize
                         ' This mirrors the chevron of hours 10 to 14: a ">" with its tip at the
                         ' left eye's inner edge.
                         UArea = New Point() _
@@ -216,68 +216,68 @@ Partial Public Class Form1
 
                         Grah.DrawLines(pnFace, UArea)
 
-                        Grah.DrawEllipse(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Total)
+                        Grah.DrawEllipse(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Vsize)
 
-                        UsbsFualColor = New SolidBrush(clrFace)
+                        UsbsPupilColor = New SolidBrush(clrFace)
 
                         Ux = Hsize
                         Uy = nHeight
-                        Uwidth = Total - r / 19
-                        Grah.FillEllipse(UsbsFualColor, ClineX + Ux, ClineY - Uy, Uwidth, Uwidth)
-                        UsbsFualColor.Dispose()
+                        Uwidth = Vsize - r / 19
+                        Grah.FillEllipse(UsbsPupilColor, ClineX + Ux, ClineY - Uy, Uwidth, Uwidth)
+                        UsbsPupilColor.Dispose()
 
                         Wsize = r / 3
                         Hsize = Wsize / 2
                         nHeight = r / 4
-                        Total = r / 5
-                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total, 0, 180)
+                        Vsize = r / 5
+                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize, 0, 180)
 
                     Case Is = 17, 18
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 4
-                        Total = r / 4
+                        Vsize = r / 4
 
-                        Grah.DrawEllipse(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Total)
-                        Grah.DrawEllipse(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Total)
+                        Grah.DrawEllipse(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, Wsize, Vsize)
+                        Grah.DrawEllipse(pnFace, ClineX + Hsize, ClineY - nHeight, Wsize, Vsize)
 
-                        UUsbsFualColor = New SolidBrush(clrFace)
+                        UUsbsPupilColor = New SolidBrush(clrFace)
 
                         UUx = Hsize + Wsize
                         UUy = nHeight
-                        UUwidth = Total - r / 19
-                        Grah.FillEllipse(UUsbsFualColor, ClineX - UUx, ClineY - UUy, UUwidth, UUwidth)
+                        UUwidth = Vsize - r / 19
+                        Grah.FillEllipse(UUsbsPupilColor, ClineX - UUx, ClineY - UUy, UUwidth, UUwidth)
                         UUx = Hsize
-                        Grah.FillEllipse(UUsbsFualColor, ClineX + UUx, ClineY - UUy, UUwidth, UUwidth)
-                        UUsbsFualColor.Dispose()
+                        Grah.FillEllipse(UUsbsPupilColor, ClineX + UUx, ClineY - UUy, UUwidth, UUwidth)
+                        UUsbsPupilColor.Dispose()
 
                         Wsize = r / 3
                         Hsize = Wsize / 2
                         nHeight = r / 4
-                        Total = r / 5
-                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total, 0, 180)
+                        Vsize = r / 5
+                        Grah.DrawArc(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize, 0, 180)
 
                     Case Is = 19, 20
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 6
-                        Total = r / 9
+                        Vsize = r / 9
 
-                        ' Two slanted strokes, each rising by Total (r / 9) toward the centre.
-                        Grah.DrawLine(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, ClineX - Hsize, ClineY - nHeight - Total)
-                        Grah.DrawLine(pnFace, ClineX + Hsize, ClineY - nHeight - Total, ClineX + Hsize + Wsize, ClineY - nHeight)
+                        ' Two slanted strokes, each rising by Vsize (r / 9) toward the centre.
+                        Grah.DrawLine(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, ClineX - Hsize, ClineY - nHeight - Vsize)
+                        Grah.DrawLine(pnFace, ClineX + Hsize, ClineY - nHeight - Vsize, ClineX + Hsize + Wsize, ClineY - nHeight)
 
                         Wsize = r / 5
                         Hsize = Wsize / 2
                         nHeight = r / 4
-                        Total = r / 3
-                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total)
+                        Vsize = r / 3
+                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize)
 
                     Case Is = 21, 22
                         Wsize = r / 4
                         Hsize = r / 4
                         nHeight = r / 6
-                        Total = r / 8
+                        Vsize = r / 8
 
                         Grah.DrawLine(pnFace, ClineX - Hsize - Wsize, ClineY - nHeight, ClineX - Hsize, ClineY - nHeight)
                         Grah.DrawLine(pnFace, ClineX + Hsize, ClineY - nHeight, ClineX + Hsize + Wsize, ClineY - nHeight)
@@ -285,8 +285,8 @@ Partial Public Class Form1
                         Wsize = r / 3
                         Hsize = Wsize / 2
                         nHeight = r / 3
-                        Total = r / 5
-                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Total)
+                        Vsize = r / 5
+                        Grah.DrawEllipse(pnFace, ClineX - Hsize, ClineY + nHeight, Wsize, Vsize)
 
                     Case Else
                         pnFace.Dispose()
@@ -404,13 +404,13 @@ Partial Public Class Form1
             ' Only when ClockDesignSecond is 99 does the minute hand get its own 8-px hub: a
             ' shadow, an outline disc and a 4-px centre. Otherwise this method draws no hub.
             If ClockDesignSecond = AnalogConst.DESIGN_SECOND_OFF Then
-                Dim bush As New SolidBrush(clrClockShadow)
-                Grah.FillEllipse(bush, ClineX - 4 + 3, ClineY - 4 + 3, 8, 8)
-                bush.Color = clrMinuteOut
-                Grah.FillEllipse(bush, ClineX - 4, ClineY - 4, 8, 8)
-                bush.Color = clrMinute
-                Grah.FillEllipse(bush, ClineX - 2, ClineY - 2, 4, 4)
-                bush.Dispose()
+                Dim brush As New SolidBrush(clrClockShadow)
+                Grah.FillEllipse(brush, ClineX - 4 + 3, ClineY - 4 + 3, 8, 8)
+                brush.Color = clrMinuteOut
+                Grah.FillEllipse(brush, ClineX - 4, ClineY - 4, 8, 8)
+                brush.Color = clrMinute
+                Grah.FillEllipse(brush, ClineX - 2, ClineY - 2, 4, 4)
+                brush.Dispose()
 
             End If
 
@@ -431,7 +431,7 @@ Partial Public Class Form1
         Dim hy As Single
         Dim nRadians As Double
         Dim pn As Pen
-        Dim bus As SolidBrush
+        Dim brush As SolidBrush
 
         Try
             ' The second hand moves in whole 6° steps and has no smooth mode.
@@ -461,11 +461,11 @@ Partial Public Class Form1
             pn.Dispose()
 
             ' The 10-px hub is drawn last so it covers the inner ends of both second-hand strokes.
-            bus = New SolidBrush(clrClockShadow)
-            Grah.FillEllipse(bus, ClineX - 5 + 3, ClineY - 5 + 3, 10, 10)
-            bus.Color = clrSecond
-            Grah.FillEllipse(bus, ClineX - 5, ClineY - 5, 10, 10)
-            bus.Dispose()
+            brush = New SolidBrush(clrClockShadow)
+            Grah.FillEllipse(brush, ClineX - 5 + 3, ClineY - 5 + 3, 10, 10)
+            brush.Color = clrSecond
+            Grah.FillEllipse(brush, ClineX - 5, ClineY - 5, 10, 10)
+            brush.Dispose()
 
         Catch ex As Exception
 
